@@ -1,0 +1,6 @@
+namespace RestaurarCopias
+{
+    public partial class Form1
+    {
+    }
+}
