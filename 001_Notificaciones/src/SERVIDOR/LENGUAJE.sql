@@ -1,0 +1,2 @@
+CREATE TABLE LENGUAJE (IDIOMA TEXT, LICENCIA TEXT, ACEPTAR TEXT, DESACTIVADO TEXT, LICENCIASI TEXT, LICENCIANO TEXT, CONEXION TEXT);
+INSERT INTO LENGUAJE (IDIOMA, LICENCIA, ACEPTAR, DESACTIVADO, LICENCIASI, LICENCIANO, CONEXION) VALUES ('ESPAÑOL', 'Nº de licencia', 'Aceptar', 'Licencia desactivada en este equipo.', 'Licencia activada correctamente.', 'La licencia no es válida.', 'No se puede conectar con el servidor de licencias.');
