@@ -135,8 +135,8 @@ Public Class Instalador
 
     End Sub
     ''' <summary>
-    ''' Each optional step swallows its own errors and the install carries on. Only errors outside
-    ''' those inner Try blocks end the run.
+    ''' Each optional step swallows its own errors and the install carries on. Only a failed copy of
+    ''' Soft and errors outside those inner Try blocks end the run.
     ''' </summary>
     Private Sub Instalar()
         Proceso = True
@@ -184,12 +184,12 @@ Public Class Instalador
             My.Application.DoEvents()
 
             Try
-                ' Overwrites existing files. A failed copy is ignored and installation continues.
+                ' Overwrites existing files. A failed copy ends the run with the error message.
                 My.Computer.FileSystem.CopyDirectory(AppDomain.CurrentDomain.BaseDirectory & "Soft", RUTASOFTWARE.Text, True)
 
                 My.Application.DoEvents()
             Catch ex As Exception
-
+                Throw
             End Try
             Try
 
@@ -255,7 +255,7 @@ Public Class Instalador
                 End Try
                 My.Application.DoEvents()
                 Try
-                    Shell("REGEDIT /S  " & System.AppDomain.CurrentDomain.BaseDirectory & "SoftGPL\RegistroImpresora.REG", AppWinStyle.Hide)
+                    Shell("REGEDIT /S  """ & System.AppDomain.CurrentDomain.BaseDirectory & "SoftGPL\RegistroImpresora.REG""", AppWinStyle.Hide)
                 Catch ex As Exception
                 End Try
                 My.Application.DoEvents()
@@ -306,18 +306,18 @@ Public Class Instalador
     ''' </summary>
     Private Sub Regedit_Report()
         Try
-            Shell("REGEDIT /S  " & System.AppDomain.CurrentDomain.BaseDirectory & "REG\office2003.REG", AppWinStyle.Hide)
+            Shell("REGEDIT /S  """ & System.AppDomain.CurrentDomain.BaseDirectory & "REG\office2003.REG""", AppWinStyle.Hide)
 
         Catch ex As Exception
          
         End Try
         Try
-            Shell("REGEDIT /S  " & System.AppDomain.CurrentDomain.BaseDirectory & "REG\office2007.REG", AppWinStyle.Hide)
+            Shell("REGEDIT /S  """ & System.AppDomain.CurrentDomain.BaseDirectory & "REG\office2007.REG""", AppWinStyle.Hide)
 
         Catch ex As Exception
         End Try
         Try
-            Shell("REGEDIT /S  " & System.AppDomain.CurrentDomain.BaseDirectory & "REG\office2010.REG", AppWinStyle.Hide)
+            Shell("REGEDIT /S  """ & System.AppDomain.CurrentDomain.BaseDirectory & "REG\office2010.REG""", AppWinStyle.Hide)
 
 
         Catch ex As Exception
@@ -325,8 +325,8 @@ Public Class Instalador
         End Try
     End Sub
     ''' <summary>
-    ''' Each delete has its own Try, so a missing item does not stop the others. The finish page
-    ''' appears even if everything failed.
+    ''' Each delete has its own Try, so a missing item does not stop the others. A program folder
+    ''' that can't be deleted ends the run with the error message.
     ''' </summary>
     Private Sub Desintalar()
         Proceso = True
@@ -350,6 +350,7 @@ Public Class Instalador
                 My.Computer.FileSystem.DeleteDirectory(RUTASOFTWARE.Text, FileIO.DeleteDirectoryOption.DeleteAllContents)
                 My.Application.DoEvents()
             Catch ex As Exception
+                Throw
             End Try
 
             My.Application.DoEvents()
@@ -408,7 +409,10 @@ Public Class Instalador
 
 
         Catch ex As Exception
-
+            MsgBox("Ha ocurrido un error durante la desinstalación.", MsgBoxStyle.Information, "Atención")
+            Proceso = False
+            Me.Close()
+            Exit Sub
         End Try
 
         My.Application.DoEvents()
@@ -476,6 +480,7 @@ Public Class Instalador
 
                 My.Application.DoEvents()
             Catch ex As Exception
+                Throw
             End Try
 
             Try
@@ -525,7 +530,10 @@ Public Class Instalador
 
 
         Catch ex As Exception
-
+            MsgBox("Ha ocurrido un error durante la reparación.", MsgBoxStyle.Information, "Atención")
+            Proceso = False
+            Me.Close()
+            Exit Sub
         End Try
         My.Application.DoEvents()
 

@@ -25,9 +25,8 @@ Public Class InstaladorTests
 
     Public Sub New()
         ' The test host names the base folder without the closing "/" that a started exe has.
-        Dim Dominio = AppDomain.CurrentDomain
-        If Not Dominio.BaseDirectory.EndsWith("/") Then Dominio.GetType().GetProperty("SetupInformationNoCopy", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dominio).ApplicationBase = Dominio.BaseDirectory & "/"
-        Base = Dominio.BaseDirectory
+        If Not AppDomain.CurrentDomain.BaseDirectory.EndsWith("/") Then Fijar(AppDomain.CurrentDomain.BaseDirectory & "/")
+        Base = AppDomain.CurrentDomain.BaseDirectory
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
         ' The stand-ins of msiexec, REGEDIT and shutdown come first on PATH.
         Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Base & "../../../../../stubs/bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
@@ -39,7 +38,7 @@ Public Class InstaladorTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Reloj.Dispose()
-        For Each d In {"/opt/VelneDex", Menu, Base & "Soft"}
+        For Each d In {"/opt/VelneDex", Menu, Base & "Soft", Base & "con espacio"}
             If Directory.Exists(d) Then Directory.Delete(d, True)
         Next
         For Each a In {Lote, "/yv12vfx86.dll", Base & "servidor"}
@@ -60,6 +59,12 @@ Public Class InstaladorTests
                 f.DialogResult = DialogResult.No
             End If
         Next
+    End Sub
+
+    ' The folder the program takes for the one of its exe.
+    Private Sub Fijar(carpeta As String)
+        Dim Dominio = AppDomain.CurrentDomain
+        Dominio.GetType().GetProperty("SetupInformationNoCopy", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dominio).ApplicationBase = carpeta
     End Sub
 
     Private Function Abrir() As Instalador
@@ -154,6 +159,50 @@ Public Class InstaladorTests
         Assert.Equal({"Jalritix TPV Comercios.lnk", "VelneDex en Internet.url"}, Nombres(Menu))
         f.CanceFinal.PerformClick()
         Assert.Equal({True, False, False, True}, EnEscritorio())
+    End Sub
+
+    ' The install media in a folder whose path holds a space: REGEDIT gets each registry file whole.
+    <Fact>
+    Public Sub W3_DesdeUnaCarpetaConEspacioRegeditRecibeCadaRegistroEntero()
+        Dim Medio = Base & "con espacio/"
+        My.Computer.FileSystem.CopyDirectory(Base & "Soft", Medio & "Soft")
+        For Each a In {"licencia.txt", "WScript.dll"}
+            File.Copy(Base & a, Medio & a)
+        Next
+        Directory.CreateDirectory(Medio & "bin")
+        File.WriteAllText(Medio & "bin/REGEDIT", "#!/bin/sh" & vbLf & "echo ""$2"" >> '" & Medio & "registros'" & vbLf)
+        Process.Start("chmod", "+x """ & Medio & "bin/REGEDIT""").WaitForExit()
+        Dim Camino = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Medio & "bin:" & Camino)
+        ' Made before the move, as the display is opened with the first form.
+        Dim f As New Instalador
+        Fijar(Medio)
+        Try
+            f.Show()
+            Reloj.Start()
+            Instalar(f)
+            f.CanceFinal.PerformClick()
+        Finally
+            Fijar(Base)
+            Environment.SetEnvironmentVariable("PATH", Camino)
+        End Try
+        For i = 1 To 50
+            If File.Exists(Medio & "registros") AndAlso File.ReadAllLines(Medio & "registros").Length = 4 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal({"REG\office2003.REG", "REG\office2007.REG", "REG\office2010.REG", "SoftGPL\RegistroImpresora.REG"}.Select(Function(r) Medio & r), File.ReadAllLines(Medio & "registros").OrderBy(Function(r) r))
+    End Sub
+
+    ' Without Soft beside the exe nothing is copied: install, and then repair, end in their error message.
+    <Fact>
+    Public Sub W3_W4_SinSoftInstalarYRepararTerminanEnError()
+        Directory.Delete(Base & "Soft", True)
+        Instalar(Abrir())
+        Dim f = Abrir()
+        f.Siguiente.PerformClick()
+        f.Siguiente.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.Equal({"Ha ocurrido un error durante la instalación.", Pregunta, "Ha ocurrido un error durante la reparación.", Pregunta}, Mensajes)
     End Sub
 
     <Fact>
