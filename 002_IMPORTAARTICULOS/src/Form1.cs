@@ -11,6 +11,8 @@ namespace IMPORTA_ARTICULOS
     public partial class Form1
     {
         private int LASTROW;
+        // What failed during the import; the closing message shows it in place of the success text.
+        private string ERRORES = "";
 
         private void Form1_Load(object sender, EventArgs e)
         {
@@ -38,8 +40,9 @@ namespace IMPORTA_ARTICULOS
                 // Moves this form behind Access so the opened table is in front for pasting.
                 SendToBack();
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                Interaction.MsgBox("No se ha podido abrir la Tabla Access: " + ex.Message, MsgBoxStyle.OkOnly, "Atención");
             }
         }
 
@@ -107,7 +110,8 @@ namespace IMPORTA_ARTICULOS
                         referencia = item[2].ToString();
                         Nombre = item[3].ToString();
                         // A non-numeric IVA, platform or status throws here and the outer catch
-                        // ends the whole loop, so later rows are not imported.
+                        // ends the whole loop, so later rows are not imported; the closing message
+                        // tells of it.
                         IVA = Conversions.ToInteger(item[4].ToString());
                         Precio = item[5].ToString();
                         // Decimal commas become points, so "3,50" is stored as "3.50" in the text
@@ -125,12 +129,14 @@ namespace IMPORTA_ARTICULOS
                         }
                     }
                 }
-                catch (Exception)
+                catch (Exception ex)
                 {
+                    ERRORES = ERRORES + "Importación detenida: " + ex.Message + "\r\n";
                 }
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                ERRORES = ERRORES + ex.Message + "\r\n";
             }
             MyConnStr.Close();
         }
@@ -167,8 +173,9 @@ namespace IMPORTA_ARTICULOS
                 // id and the next row takes its number.
                 LASTROW = LASTROW + 1;
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                ERRORES = ERRORES + referencia + ": " + ex.Message + "\r\n";
             }
             MyConnStr.Close();
         }
@@ -212,13 +219,20 @@ namespace IMPORTA_ARTICULOS
             // The staging table must be closed in Access before reading, as the dialog text asks.
             Interaction.MsgBox("Cierre la Tabla Access y pulse en Aceptar para Iniciar.", MsgBoxStyle.OkOnly, "Atención");
             tapar.Visible = true;
-            // The last id is read once before the loop and then counted up in memory, so each
-            // insert does not re-query MAX.
-            busca_lastrow();
-            // Lets the covering panel paint before the long blocking import on the UI thread.
-            System.Windows.Forms.Application.DoEvents();
-            importa_access();
-            Interaction.MsgBox("Proceso Finalizado Correctamente", MsgBoxStyle.OkOnly, "Atención");
+            try
+            {
+                // The last id is read once before the loop and then counted up in memory, so each
+                // insert does not re-query MAX. An article database that can't be read imports nothing.
+                busca_lastrow();
+                // Lets the covering panel paint before the long blocking import on the UI thread.
+                System.Windows.Forms.Application.DoEvents();
+                importa_access();
+            }
+            catch (Exception ex)
+            {
+                ERRORES = ERRORES + ex.Message + "\r\n";
+            }
+            Interaction.MsgBox(ERRORES == "" ? "Proceso Finalizado Correctamente" : "Proceso Finalizado con Errores:\r\n" + ERRORES, MsgBoxStyle.OkOnly, "Atención");
             Close();
         }
     }

@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.Data;
 using System.IO;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
 using IMPORTA_ARTICULOS;
 using IMPORTA_ARTICULOS.My;
@@ -34,6 +35,25 @@ namespace ImportarArticulos.Tests
         private static void Stage(params string[] row)
         {
             Sql("PRINTER.MDB", "INSERT INTO IMPORTA_ARTICULOS (EAN, REFERENCIA, NOMBRE, IVA, PRECIO, PLATAFORMA, STATUS, ACTIVO) VALUES (?,?,?,?,?,?,?,?)", row);
+        }
+
+        // Clicks "Iniciar Proceso", closing each message box; returns their texts.
+        private static List<string> IniciarProceso(Form1 form)
+        {
+            var boxes = new List<string>();
+            var timer = new Timer { Interval = 200 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (Form box in Application.OpenForms.Cast<Form>().Where(f => f.GetType().Name == "MessageBoxForm").ToList())
+                {
+                    boxes.Add((string)box.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(box));
+                    box.Close();
+                }
+            };
+            timer.Start();
+            form.Button2.PerformClick();
+            timer.Stop();
+            return boxes;
         }
 
         private static int Staged()
@@ -78,7 +98,7 @@ namespace ImportarArticulos.Tests
         }
 
         // Rows lacking EAN, or whose reference is already taken, are skipped without using up an id;
-        // the non-numeric IVA of the fifth row ends the import there.
+        // the non-numeric IVA of the fifth row ends the import there. The closing message tells of both.
         [Theory]
         [InlineData(0, 1)]
         [InlineData(41, 42)]
@@ -97,27 +117,39 @@ namespace ImportarArticulos.Tests
             Stage("8410004", "REF4", "Cuatro", "10", "2", "1", "0", "S");
             Stage("8410005", "REF5", "IVA mal", "x", "2", "1", "0", "S");
             Stage("8410006", "REF6", "Seis", "21", "2", "1", "0", "S");
-            var boxes = new List<string>();
-            var timer = new Timer { Interval = 200 };
-            timer.Tick += (s, e) =>
-            {
-                foreach (Form box in Application.OpenForms.Cast<Form>().Where(f => f.GetType().Name == "MessageBoxForm").ToList())
-                {
-                    boxes.Add(box.Text);
-                    box.Close();
-                }
-            };
-            timer.Start();
+            var boxes = IniciarProceso(form);
 
-            form.Button2.PerformClick();
-            timer.Stop();
-
-            Assert.Equal(new[] { "Atención", "Atención" }, boxes);
+            Assert.Equal(2, boxes.Count);
+            Assert.StartsWith("Proceso Finalizado con Errores:\r\nREF1: ", boxes[1]);
+            Assert.Contains("\r\nImportación detenida: ", boxes[1]);
             Assert.True(form.IsDisposed);
             var imported = Sql("ARTICULOS.SDF", "SELECT id, ean, referencia, iva, precio FROM ARTICULOS WHERE id >= ? ORDER BY id", first);
             Assert.Equal(
                 new[] { first + " 8410001 REF1 21 3.50", (first + 1) + " 8410004 REF4 10 2" },
                 imported.Rows.Cast<DataRow>().Select(r => string.Join(" ", r.ItemArray)));
+        }
+
+        // A database that can't be opened imports nothing, and the closing message says so.
+        [Theory]
+        [InlineData("PRINTER.MDB")]
+        [InlineData("ARTICULOS.SDF")]
+        public void IniciarProcesoSinBaseDeDatosNoDaElProcesoPorBueno(string database)
+        {
+            var form = new Form1();
+            form.Show();
+            File.Move(Path.Combine(Servidor, database), Path.Combine(Servidor, "aparte"));
+            List<string> boxes;
+            try
+            {
+                boxes = IniciarProceso(form);
+            }
+            finally
+            {
+                File.Move(Path.Combine(Servidor, "aparte"), Path.Combine(Servidor, database));
+            }
+
+            Assert.StartsWith("Proceso Finalizado con Errores:", boxes[1]);
+            Assert.True(form.IsDisposed);
         }
     }
 }
