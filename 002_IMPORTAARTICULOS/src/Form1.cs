@@ -26,16 +26,16 @@ namespace IMPORTA_ARTICULOS
             try
             {
                 // Declare objects.
-                Microsoft.Office.Interop.Access.Application objAccess1 = new Microsoft.Office.Interop.Access.Application();
+                Microsoft.Office.Interop.Access.Application objAccess = new Microsoft.Office.Interop.Access.Application();
                 string strDBPath;
 
                 // Make Access visible and open a database.
-                objAccess1.Visible = true;
+                objAccess.Visible = true;
                 // Built from the current directory, while the OLE DB connections use
                 // |DataDirectory|; both must resolve to the same SERVIDOR folder.
-                strDBPath = Directory.GetCurrentDirectory().ToString() + "\\SERVIDOR\\PRINTER.mdb";
-                objAccess1.OpenCurrentDatabase(strDBPath, false, "");
-                objAccess1.DoCmd.OpenTable("IMPORTA_ARTICULOS", Microsoft.Office.Interop.Access.AcView.acViewNormal, Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit);
+                strDBPath = Directory.GetCurrentDirectory() + "\\SERVIDOR\\PRINTER.mdb";
+                objAccess.OpenCurrentDatabase(strDBPath, false, "");
+                objAccess.DoCmd.OpenTable("IMPORTA_ARTICULOS", Microsoft.Office.Interop.Access.AcView.acViewNormal, Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit);
 
                 // Moves this form behind Access so the opened table is in front for pasting.
                 SendToBack();
@@ -48,49 +48,49 @@ namespace IMPORTA_ARTICULOS
 
         private void borra()
         {
-            OleDbCommand MyConn;
-            string SQL = "";
-            MyConn = new OleDbCommand();
-            OleDbConnection MyConnStr = new OleDbConnection();
-            string MyData = "";
-            SQL = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\\SERVIDOR\\PRINTER.MDB;Persist Security Info=True;";
-            MyConnStr.ConnectionString = SQL;
-            MyConn.Connection = MyConnStr;
+            OleDbCommand MyCommand;
+            string ConnectionString = "";
+            MyCommand = new OleDbCommand();
+            OleDbConnection MyConnection = new OleDbConnection();
+            string Query = "";
+            ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\\SERVIDOR\\PRINTER.MDB;Persist Security Info=True;";
+            MyConnection.ConnectionString = ConnectionString;
+            MyCommand.Connection = MyConnection;
             try
             {
-                MyConnStr.Open();
+                MyConnection.Open();
                 // Errors such as a locked or missing database are swallowed, and the tool opens as
                 // normal.
-                MyData = "DELETE * FROM IMPORTA_ARTICULOS";
-                MyConn.CommandText = MyData;
-                MyConn.ExecuteNonQuery();
+                Query = "DELETE * FROM IMPORTA_ARTICULOS";
+                MyCommand.CommandText = Query;
+                MyCommand.ExecuteNonQuery();
             }
             catch (Exception)
             {
             }
-            MyConnStr.Close();
+            MyConnection.Close();
         }
 
         private void importa_access()
         {
-            OleDbCommand MyConn;
-            string SQL = "";
-            MyConn = new OleDbCommand();
-            OleDbConnection MyConnStr = new OleDbConnection();
-            string MyData = "";
-            SQL = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\\SERVIDOR\\PRINTER.MDB;Persist Security Info=True;";
-            MyConnStr.ConnectionString = SQL;
-            MyConn.Connection = MyConnStr;
+            OleDbCommand MyCommand;
+            string ConnectionString = "";
+            MyCommand = new OleDbCommand();
+            OleDbConnection MyConnection = new OleDbConnection();
+            string Query = "";
+            ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\\SERVIDOR\\PRINTER.MDB;Persist Security Info=True;";
+            MyConnection.ConnectionString = ConnectionString;
+            MyCommand.Connection = MyConnection;
             try
             {
-                MyConnStr.Open();
-                MyData = "SELECT * FROM IMPORTA_ARTICULOS";
+                MyConnection.Open();
+                Query = "SELECT * FROM IMPORTA_ARTICULOS";
 
                 OleDbDataAdapter da;
 
                 DataSet ds = new DataSet();
                 ds.Clear();
-                da = new OleDbDataAdapter(MyData, MyConnStr);
+                da = new OleDbDataAdapter(Query, MyConnection);
                 da.Fill(ds, "CABECERAENTRADA");
                 try
                 {
@@ -100,7 +100,7 @@ namespace IMPORTA_ARTICULOS
                         string referencia = "";
                         string Nombre = "";
                         int IVA = 0;
-                        string Precio = Conversions.ToString(0);
+                        string Precio = "0";
                         int status = 0;
                         int plataform = 0;
                         string activo = "";
@@ -138,37 +138,37 @@ namespace IMPORTA_ARTICULOS
             {
                 ERRORES = ERRORES + ex.Message + "\r\n";
             }
-            MyConnStr.Close();
+            MyConnection.Close();
         }
 
         private void insert_row(string ean, string referencia, string nombre, int iva, string precio, int plataform, int status, string activo)
         {
-            OleDbCommand MyConn;
-            string SQL = "";
-            MyConn = new OleDbCommand();
-            OleDbConnection MyConnStr = new OleDbConnection();
-            string MyData = "";
-            SQL = "Provider=Microsoft.SQLSERVER.CE.OLEDB.3.5;Data Source=|DataDirectory|\\SERVIDOR\\ARTICULOS.SDF";
-            MyConnStr.ConnectionString = SQL;
-            MyConn.Connection = MyConnStr;
+            OleDbCommand MyCommand;
+            string ConnectionString = "";
+            MyCommand = new OleDbCommand();
+            OleDbConnection MyConnection = new OleDbConnection();
+            string Query = "";
+            ConnectionString = "Provider=Microsoft.SQLSERVER.CE.OLEDB.3.5;Data Source=|DataDirectory|\\SERVIDOR\\ARTICULOS.SDF";
+            MyConnection.ConnectionString = ConnectionString;
+            MyCommand.Connection = MyConnection;
             try
             {
-                MyConnStr.Open();
-                MyData = "INSERT INTO ARTICULOS VALUES(?,?,?,?,?,?,?,?,?)";
-                MyConn.CommandText = MyData;
+                MyConnection.Open();
+                Query = "INSERT INTO ARTICULOS VALUES(?,?,?,?,?,?,?,?,?)";
+                MyCommand.CommandText = Query;
                 // The first placeholder is the id; with positional ? markers the order of these
                 // AddWithValue calls must match the ARTICULOS column order, not the parameter
                 // names.
-                MyConn.Parameters.AddWithValue("@id", LASTROW);
-                MyConn.Parameters.AddWithValue("@ean", ean);
-                MyConn.Parameters.AddWithValue("@referencia", referencia);
-                MyConn.Parameters.AddWithValue("@nombre", nombre);
-                MyConn.Parameters.AddWithValue("@iva", Conversions.ToString(iva));
-                MyConn.Parameters.AddWithValue("@precio", precio);
-                MyConn.Parameters.AddWithValue("@plataform", plataform);
-                MyConn.Parameters.AddWithValue("@status", status);
-                MyConn.Parameters.AddWithValue("@activo", activo);
-                MyConn.ExecuteNonQuery();
+                MyCommand.Parameters.AddWithValue("@id", LASTROW);
+                MyCommand.Parameters.AddWithValue("@ean", ean);
+                MyCommand.Parameters.AddWithValue("@referencia", referencia);
+                MyCommand.Parameters.AddWithValue("@nombre", nombre);
+                MyCommand.Parameters.AddWithValue("@iva", Conversions.ToString(iva));
+                MyCommand.Parameters.AddWithValue("@precio", precio);
+                MyCommand.Parameters.AddWithValue("@plataform", plataform);
+                MyCommand.Parameters.AddWithValue("@status", status);
+                MyCommand.Parameters.AddWithValue("@activo", activo);
+                MyCommand.ExecuteNonQuery();
                 // Advanced only after a successful insert, so a row that throws does not use up an
                 // id and the next row takes its number.
                 LASTROW = LASTROW + 1;
@@ -177,26 +177,26 @@ namespace IMPORTA_ARTICULOS
             {
                 ERRORES = ERRORES + referencia + ": " + ex.Message + "\r\n";
             }
-            MyConnStr.Close();
+            MyConnection.Close();
         }
 
         private void busca_lastrow()
         {
             LASTROW = 0;
-            string SQL = "";
-            OleDbConnection MyConnStr = new OleDbConnection();
-            SQL = "Provider=Microsoft.SQLSERVER.CE.OLEDB.3.5;Data Source=|DataDirectory|\\SERVIDOR\\ARTICULOS.SDF";
-            MyConnStr.ConnectionString = SQL;
-            MyConnStr.Open();
+            string ConnectionString = "";
+            OleDbConnection MyConnection = new OleDbConnection();
+            ConnectionString = "Provider=Microsoft.SQLSERVER.CE.OLEDB.3.5;Data Source=|DataDirectory|\\SERVIDOR\\ARTICULOS.SDF";
+            MyConnection.ConnectionString = ConnectionString;
+            MyConnection.Open();
             OleDbDataAdapter da;
 
             DataSet ds = new DataSet();
             ds.Clear();
-            string x = "";
-            x = "SELECT MAX(id) FROM ARTICULOS";
-            da = new OleDbDataAdapter(x, MyConnStr);
+            string Query = "";
+            Query = "SELECT MAX(id) FROM ARTICULOS";
+            da = new OleDbDataAdapter(Query, MyConnection);
             da.Fill(ds, "CABECERAENTRADA");
-            MyConnStr.Close();
+            MyConnection.Close();
             LASTROW = 0;
             try
             {

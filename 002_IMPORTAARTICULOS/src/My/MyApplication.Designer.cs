@@ -8,7 +8,7 @@ namespace IMPORTA_ARTICULOS.My {
     [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
     internal class MyApplication : Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase {
         
-        #pragma warning disable 419, 419
+        #pragma warning disable 419
         [System.Diagnostics.DebuggerHiddenAttribute()]
         [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
         [STAThread()]
@@ -20,7 +20,7 @@ namespace IMPORTA_ARTICULOS.My {
             }
             MyProject.Application.Run(Args);
         }
-        #pragma warning restore 419, 419
+        #pragma warning restore 419
         
         [System.Diagnostics.DebuggerStepThroughAttribute()]
         public MyApplication() : 

@@ -7,11 +7,11 @@ namespace IMPORTA_ARTICULOS.My {
     [System.CodeDom.Compiler.GeneratedCodeAttribute("MyTemplate", "8.0.0.0")]
     internal class MyComputer : Microsoft.VisualBasic.Devices.Computer {
         
-        #pragma warning disable 419, 419
+        #pragma warning disable 419
         [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)]
         [System.Diagnostics.DebuggerHiddenAttribute()]
         public MyComputer() {
         }
-        #pragma warning restore 419, 419
+        #pragma warning restore 419
     }
 }
