@@ -5,23 +5,18 @@ Public Class Mensaje
     Private MargenAltura As Integer = 40
     Private MargenDistanciaDerecha As Integer = 5
     Private consultaSql As String
-    Dim registro2 As String = ""
-    Dim registro3 As String = ""
-    Dim registro4 As String = ""
-    Dim registro5 As String = ""
-    Dim registro1 As Object = False
     Dim mostrandoForm As Boolean = False
 
     Sub New()
         InitializeComponent()
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Mensaje_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
         Notificacion.Visible = False
 
     End Sub
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Mensaje_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.ParametrosTableAdapter.Fill(Me.ParametrosDataSet.Parametros)
             Me.LEBASITableAdapter.Fill(Me.CLIENTESDataSet.LEBASI)
@@ -146,7 +141,7 @@ Public Class Mensaje
         Return
     End Sub
 
-    'Initial notifi .
+    'Muestra la notificación.
     Private Sub MostrarNotificacion()
         Try
             Notificacion.Visible = True
@@ -180,7 +175,7 @@ Public Class Mensaje
         End If
     End Sub
 
-    Private Sub Cerrar(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Aceptar(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         ComprobarLicencia()
     End Sub
