@@ -35,10 +35,10 @@ Public Class Instalador
 
     Private Sub Instalador_FormClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
-        ' Blocks closing while Instalar, Reparar or Desintalar is running. Once Paso6 is shown,
+        ' Blocks closing while Instalar, Reparar or Desinstalar is running. Once Paso6 is shown,
         ' closing is allowed again.
         If Proceso = True And Paso6.Visible = False Then
-            e.Cancel = 1
+            e.Cancel = True
             Exit Sub
         End If
         If My.Computer.FileSystem.DirectoryExists(RUTASOFTWARE.Text) Then
@@ -92,7 +92,7 @@ Public Class Instalador
                 p82.Text = "Espere mientras el programa de instalación elimina Jalritix TPV Comercios. Esta operación tardará unos minutos."
                 p83.Text = "Eliminando el programa"
 
-                Desintalar()
+                Desinstalar()
             End If
             Exit Sub
         End If
@@ -158,14 +158,12 @@ Public Class Instalador
             If chkruntime.Checked Then
                 Try
 
-                    Dim resultado As Integer = -1
                     Dim instalacion As System.Diagnostics.Process
 
                     ' The path is quoted because the base directory may contain spaces. The x86
                     ' package is waited for. The x64 one below is started without waiting, so it
                     ' may still be running during the file copy.
                     instalacion = Process.Start("msiexec", " /i """ & AppDomain.CurrentDomain.BaseDirectory & "SoftGPL\x86.msi"" /quiet")
-                    Dim intaccion As Integer = instalacion.Id
                     instalacion.WaitForExit()
                     Try
 
@@ -227,22 +225,22 @@ Public Class Instalador
                 Shell(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "\Inicio Servidor Jalritix TPV Comercios.bat", AppWinStyle.Hide, False)
             End If
             My.Application.DoEvents()
-            ' The folder must exist before CreateShortcutb saves links into it.
+            ' The folder must exist before CreateStartMenuShortcut saves links into it.
             My.Computer.FileSystem.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.StartMenu) & "\Jalritix TPV Comercios")
-            CreateShortcutb("Jalritix TPV Comercios", RUTASOFTWARE.Text & "\inicio.exe", True, , , , , , RUTASOFTWARE.Text)
+            CreateStartMenuShortcut("Jalritix TPV Comercios", RUTASOFTWARE.Text & "\inicio.exe", True, , , , , , RUTASOFTWARE.Text)
             If chkutil.Checked = True Then
 
-                CreateShortcutb("Restaurar Copias de Seguridad", RUTASOFTWARE.Text & "\RestaurarCopias.exe", True, , , , , , RUTASOFTWARE.Text)
-                CreateShortcutb("Importar Artículos", RUTASOFTWARE.Text & "\ImportarArticulos.exe", True, , , , , , RUTASOFTWARE.Text)
+                CreateStartMenuShortcut("Restaurar Copias de Seguridad", RUTASOFTWARE.Text & "\RestaurarCopias.exe", True, , , , , , RUTASOFTWARE.Text)
+                CreateStartMenuShortcut("Importar Artículos", RUTASOFTWARE.Text & "\ImportarArticulos.exe", True, , , , , , RUTASOFTWARE.Text)
             End If
             If chkmanual.Checked = True Then
 
-                CreateShortcutb("Manuales y Documentación", RUTASOFTWARE.Text & "\Manuales", True, , , , , , )
+                CreateStartMenuShortcut("Manuales y Documentación", RUTASOFTWARE.Text & "\Manuales", True, , , , , , )
 
             End If
 
             ' Always created, whatever components were chosen.
-            CreateShortcutc("VelneDex en Internet", "www.proveedor-tpv.example", True, , , , , , )
+            CreateStartMenuShortcut_url("VelneDex en Internet", "www.proveedor-tpv.example", True, , , , , , )
             PROGRESO.Value = 75
 
             If chkcreator.Checked Then
@@ -328,11 +326,10 @@ Public Class Instalador
     ''' Each delete has its own Try, so a missing item does not stop the others. A program folder
     ''' that can't be deleted ends the run with the error message.
     ''' </summary>
-    Private Sub Desintalar()
+    Private Sub Desinstalar()
         Proceso = True
 
 
-        Dim systemFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.System).ToUpper()
         CanceFinal.Enabled = False
 
         Try
@@ -456,7 +453,6 @@ Public Class Instalador
         Reparado = True
         Proceso = True
 
-        Dim systemFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.System).ToUpper()
         CanceFinal.Enabled = False
 
 
@@ -506,20 +502,20 @@ Public Class Instalador
 
             My.Computer.FileSystem.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.StartMenu) & "\Jalritix TPV Comercios")
 
-            CreateShortcutb("Jalritix TPV Comercios", RUTASOFTWARE.Text & "\inicio.exe", True, , , , , , RUTASOFTWARE.Text)
+            CreateStartMenuShortcut("Jalritix TPV Comercios", RUTASOFTWARE.Text & "\inicio.exe", True, , , , , , RUTASOFTWARE.Text)
 
 
             If chkutil.Checked = True Then
-                CreateShortcutb("Restaurar Copias de Seguridad", RUTASOFTWARE.Text & "\RestaurarCopias.exe", True, , , , , , RUTASOFTWARE.Text)
-                CreateShortcutb("Importar Artículos", RUTASOFTWARE.Text & "\ImportarArticulos.exe", True, , , , , , RUTASOFTWARE.Text)
+                CreateStartMenuShortcut("Restaurar Copias de Seguridad", RUTASOFTWARE.Text & "\RestaurarCopias.exe", True, , , , , , RUTASOFTWARE.Text)
+                CreateStartMenuShortcut("Importar Artículos", RUTASOFTWARE.Text & "\ImportarArticulos.exe", True, , , , , , RUTASOFTWARE.Text)
             End If
             If chkmanual.Checked = True Then
 
-                CreateShortcutb("Manuales y Documentación", RUTASOFTWARE.Text & "\Manuales", True, , , , , , )
+                CreateStartMenuShortcut("Manuales y Documentación", RUTASOFTWARE.Text & "\Manuales", True, , , , , , )
 
             End If
 
-            CreateShortcutc("VelneDex en Internet", "www.proveedor-tpv.example", True, , , , , , )
+            CreateStartMenuShortcut_url("VelneDex en Internet", "www.proveedor-tpv.example", True, , , , , , )
             My.Application.DoEvents()
             Regedit_Report()
             My.Application.DoEvents()
@@ -635,12 +631,12 @@ Public Class Instalador
 
     End Sub
     ''' <summary>
-    ''' Here Desktop True places the link in the start menu program folder, not on the desktop.
+    ''' StartMenu True places the link in the start menu program folder.
     ''' </summary>
-    Private Sub CreateShortcutb(ByVal NameShortcut As String, ByVal Target As String, ByVal Desktop As Boolean, Optional ByVal RutaAcceso As String = "", Optional ByVal Arguments As String = "", Optional ByVal Description As String = "", Optional ByVal HotKey As String = "", Optional ByVal Icon As String = "", Optional ByVal WorkingDirectory As String = "")
+    Private Sub CreateStartMenuShortcut(ByVal NameShortcut As String, ByVal Target As String, ByVal StartMenu As Boolean, Optional ByVal RutaAcceso As String = "", Optional ByVal Arguments As String = "", Optional ByVal Description As String = "", Optional ByVal HotKey As String = "", Optional ByVal Icon As String = "", Optional ByVal WorkingDirectory As String = "")
         Dim WshShell As Object = CreateObject("WScript.shell")
         Dim link As Object
-        If Desktop = True Then
+        If StartMenu = True Then
             link = WshShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.StartMenu) & "\Jalritix TPV Comercios\" & NameShortcut & ".lnk")
 
         Else
@@ -678,18 +674,15 @@ Public Class Instalador
             .Save()
         End With
     End Sub
-    Sub CREATE_DESKTOP_SHORTCUT()
-
-    End Sub
 
     ''' <summary>
-    ''' Like CreateShortcutb, Desktop True writes into the start menu program folder.
+    ''' Like CreateStartMenuShortcut, StartMenu True writes into the start menu program folder.
     ''' </summary>
-    Private Sub CreateShortcutc(ByVal NameShortcut As String, ByVal Target As String, ByVal Desktop As Boolean, Optional ByVal RutaAcceso As String = "", Optional ByVal Arguments As String = "", Optional ByVal Description As String = "", Optional ByVal HotKey As String = "", Optional ByVal Icon As String = "", Optional ByVal WorkingDirectory As String = "")
+    Private Sub CreateStartMenuShortcut_url(ByVal NameShortcut As String, ByVal Target As String, ByVal StartMenu As Boolean, Optional ByVal RutaAcceso As String = "", Optional ByVal Arguments As String = "", Optional ByVal Description As String = "", Optional ByVal HotKey As String = "", Optional ByVal Icon As String = "", Optional ByVal WorkingDirectory As String = "")
         Dim WshShell As Object = CreateObject("WScript.shell")
         Dim link As Object
 
-        If Desktop = True Then
+        If StartMenu = True Then
 
             link = WshShell.CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.StartMenu) & "\Jalritix TPV Comercios\" & NameShortcut & ".url")
 

@@ -103,7 +103,7 @@ Public Class InstaladorTests
     End Function
 
     <Fact>
-    Public Sub W1_LoadLeeLaLicenciaYVeLaCarpetaInstalada()
+    Public Sub LoadLeeLaLicenciaYVeLaCarpetaInstalada()
         Directory.CreateDirectory(Ruta)
         Dim f = Abrir()
         Assert.Equal(File.ReadAllText(Base & "licencia.txt"), f.licencia.Text)
@@ -115,7 +115,7 @@ Public Class InstaladorTests
     End Sub
 
     <Fact>
-    Public Sub W2_SiguienteRecorreLosPasosYSinAceptoNoPasaDeLaLicencia()
+    Public Sub SiguienteRecorreLosPasosYSinAceptoNoPasaDeLaLicencia()
         Dim f = Abrir()
         f.Siguiente.PerformClick()
         Assert.True(f.Paso2.Visible AndAlso f.Atras.Enabled)
@@ -133,7 +133,7 @@ Public Class InstaladorTests
     End Sub
 
     <Fact>
-    Public Sub W3_InstalarCopiaSoftColocaYArrancaElLoteYCreaElMenu()
+    Public Sub InstalarCopiaSoftColocaYArrancaElLoteYCreaElMenu()
         File.SetAttributes(Base & "Soft/inicio.exe", FileAttributes.ReadOnly)
         Dim f = Abrir()
         Instalar(f)
@@ -149,7 +149,7 @@ Public Class InstaladorTests
     End Sub
 
     <Fact>
-    Public Sub W3_ConUnidadTYSinUtilidadesNiManualesNoHayLoteNiSusAccesos()
+    Public Sub ConUnidadTYSinUtilidadesNiManualesNoHayLoteNiSusAccesos()
         Dim f = Abrir()
         f.Dispongo.Checked = True
         f.chkutil.Checked = False
@@ -163,7 +163,7 @@ Public Class InstaladorTests
 
     ' The install media in a folder whose path holds a space: REGEDIT gets each registry file whole.
     <Fact>
-    Public Sub W3_DesdeUnaCarpetaConEspacioRegeditRecibeCadaRegistroEntero()
+    Public Sub DesdeUnaCarpetaConEspacioRegeditRecibeCadaRegistroEntero()
         Dim Medio = Base & "con espacio/"
         My.Computer.FileSystem.CopyDirectory(Base & "Soft", Medio & "Soft")
         For Each a In {"licencia.txt", "WScript.dll"}
@@ -195,7 +195,7 @@ Public Class InstaladorTests
 
     ' Without Soft beside the exe nothing is copied: install, and then repair, end in their error message.
     <Fact>
-    Public Sub W3_W4_SinSoftInstalarYRepararTerminanEnError()
+    Public Sub SinSoftInstalarYRepararTerminanEnError()
         Directory.Delete(Base & "Soft", True)
         Instalar(Abrir())
         Dim f = Abrir()
@@ -206,7 +206,7 @@ Public Class InstaladorTests
     End Sub
 
     <Fact>
-    Public Sub W4_RepararCopiaDeNuevoYRehaceLoteYAccesos()
+    Public Sub RepararCopiaDeNuevoYRehaceLoteYAccesos()
         Directory.CreateDirectory(Ruta)
         File.WriteAllText(Ruta & "/inicio.exe", "dañado")
         Dim f = Abrir()
@@ -221,7 +221,7 @@ Public Class InstaladorTests
     End Sub
 
     <Fact>
-    Public Sub W5_EliminarBorraInstalacionLoteMenuYEscritorio()
+    Public Sub EliminarBorraInstalacionLoteMenuYEscritorio()
         Directory.CreateDirectory(Ruta)
         Directory.CreateDirectory(Menu)
         Directory.CreateDirectory(Escritorio)
@@ -239,7 +239,7 @@ Public Class InstaladorTests
     End Sub
 
     <Fact>
-    Public Sub W6_NoCierraDuranteLaInstalacionYAlFinalizarCreaLosAccesosMarcados()
+    Public Sub NoCierraDuranteLaInstalacionYAlFinalizarCreaLosAccesosMarcados()
         Dim f = Abrir()
         ' Instalar hides Atras once the run is going: a close then is refused.
         AddHandler f.Atras.VisibleChanged, Sub() f.Close()
