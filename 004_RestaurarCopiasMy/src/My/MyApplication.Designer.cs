@@ -19,13 +19,8 @@ namespace RestaurarCopias.My {
         [global::System.Diagnostics.DebuggerStepThrough()]
         public MyApplication() :
                 base(global::Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows) {
-            global::System.Collections.Generic.List<global::System.WeakReference> instances = instanceList;
-            global::System.Threading.Monitor.Enter(instances);
-            try {
+            lock (instanceList) {
                 instanceList.Add(new global::System.WeakReference(this));
-            }
-            finally {
-                global::System.Threading.Monitor.Exit(instances);
             }
             this.IsSingleInstance = false;
             this.EnableVisualStyles = true;
